@@ -33,7 +33,7 @@ Public Class main
         Application.Exit()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Exit_Button.Click
+    Private Sub Exit_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Exit_Button.Click
         Application.Exit()
     End Sub
 End Class
